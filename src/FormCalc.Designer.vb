@@ -313,6 +313,7 @@ Partial Class FormCalc
         Me.Controls.Add(Me.txtResult)
         Me.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.Name = "FormCalc"
         Me.Text = "FormCalc"

@@ -64,7 +64,7 @@ Public Class FormCalc
             Case 2 '加法
                 Me.Text = "加法"
                 LblInstruction.Text = "計算しなさい。[ " & Question.Count.ToString & "問 ]"
-                LblHint.Text = "同符号の加法" & vbCrLf & Space(2) + "…絶対値の和に共通の符号異符号の加法" & vbCrLf & Space(2) & "…絶対値の差に絶対値の大きい方の符号"
+                LblHint.Text = "同符号の加法" & vbCrLf & Space(2) + "…絶対値の和に共通の符号" & vbCrLf & "異符号の加法" & vbCrLf & Space(2) & "…絶対値の差に絶対値の大きい方の符号"
             Case 3 '減法を加法になおす
                 Me.Text = "減法を加法になおす"
                 LblInstruction.Text = "減法を加法になおしなさい。[ " & Question.Count.ToString & "問 ]"
@@ -226,6 +226,7 @@ Public Class FormCalc
                                 StageClear = 0
                                 My.Settings.StageClear = 0
                                 My.Settings.StepUp = False
+                                StepUp = False
                         End Select
                         .Dispose()
                     End With

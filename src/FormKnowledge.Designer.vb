@@ -121,6 +121,7 @@ Partial Class FormKnowledge
         Me.Controls.Add(Me.LbRAN)
         Me.Controls.Add(Me.txtResult)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Name = "FormKnowledge"
         Me.Text = "知識"
         Me.GBAns.ResumeLayout(False)

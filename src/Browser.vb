@@ -1,0 +1,3 @@
+Public Class Browser
+
+End Class
