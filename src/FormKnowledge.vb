@@ -17,7 +17,7 @@ Public Class FormKnowledge
         txtResult.Text = ""
     End Sub
 
-    Private Sub Knowledge_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub Knowledge_Shown(sender As Object, e As EventArgs) Handles Me.Load, Me.Shown
         Me.Location = New System.Drawing.Point(Me.Owner.Left + Me.Owner.Width, Me.Owner.Top)
     End Sub
 
