@@ -65,7 +65,7 @@ Partial Class DialogLecture
         Me.MinimizeBox = False
         Me.Name = "DialogLecture"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Dialog1"
         Me.ResumeLayout(False)
         Me.PerformLayout()

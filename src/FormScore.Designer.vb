@@ -22,30 +22,19 @@ Partial Class FormScore
     'コード エディターを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.LblStage = New System.Windows.Forms.Label()
         Me.LblScore = New System.Windows.Forms.Label()
         Me.BtnClose = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'LblStage
-        '
-        Me.LblStage.AutoSize = True
-        Me.LblStage.Font = New System.Drawing.Font("メイリオ", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.LblStage.Location = New System.Drawing.Point(12, 12)
-        Me.LblStage.Name = "LblStage"
-        Me.LblStage.Size = New System.Drawing.Size(130, 180)
-        Me.LblStage.TabIndex = 0
-        Me.LblStage.Text = "知識" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "加法" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "減法を加法になおす" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(　)のない式にする" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(　)のない式の計算" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "乗法" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "累乗" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "除法" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "四則混合算"
-        '
         'LblScore
         '
+        Me.LblScore.AutoSize = True
         Me.LblScore.Font = New System.Drawing.Font("メイリオ", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.LblScore.Location = New System.Drawing.Point(160, 12)
+        Me.LblScore.Location = New System.Drawing.Point(12, 12)
         Me.LblScore.Name = "LblScore"
-        Me.LblScore.Size = New System.Drawing.Size(60, 180)
+        Me.LblScore.Size = New System.Drawing.Size(180, 180)
         Me.LblScore.TabIndex = 1
         Me.LblScore.Text = "0点"
-        Me.LblScore.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'BtnClose
         '
@@ -67,7 +56,6 @@ Partial Class FormScore
         Me.ClientSize = New System.Drawing.Size(234, 248)
         Me.Controls.Add(Me.BtnClose)
         Me.Controls.Add(Me.LblScore)
-        Me.Controls.Add(Me.LblStage)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "FormScore"
         Me.ShowInTaskbar = False
@@ -77,7 +65,6 @@ Partial Class FormScore
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents LblStage As Label
     Friend WithEvents LblScore As Label
     Friend WithEvents BtnClose As Button
 End Class

@@ -260,7 +260,8 @@ Public Class JobTests
                                             f.BtnClose.PerformClick()
                                         End Sub)
                  main.今回の成績RToolStripMenuItem.PerformClick()
-                 Assert.Equal(Enumerable.Range(1, 9).Select(Function(i) i * 10 & "点"), shown)
+                 Assert.Equal({"知識　10点", "加法　20点", "減法を加法になおす　30点", "(　)のない式にする　40点", "(　)のない式の計算　50点",
+                              "乗法　60点", "累乗　70点", "除法　80点", "四則混合算　90点"}, shown)
              End Sub)
     End Sub
 
@@ -324,6 +325,7 @@ Public Class JobTests
                  Dim moved As Point = Nothing
                  WhenOpen(Of DialogLecture)(Sub(d)
                                                 Dim start = d.Location
+                                                Assert.Equal((main.Right, main.Top), (d.Left, d.Top))
                                                 Raise(d.LblMessage, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                                                 Raise(d.LblMessage, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 25, 8, 0))
                                                 moved = d.Location - New Size(start)
