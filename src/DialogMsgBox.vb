@@ -11,7 +11,9 @@ Public Class DialogMsgBox
 
     Private Sub DialogMsgBox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Tag "Exclamation" puts the exclamation icon beside the message; any other Tag shows none.
+        ' It speaks for this showing only, since the default instance serves the next caller too.
         PictureBox1.Visible = (CStr(Me.Tag) = "Exclamation")
+        Me.Tag = Nothing
         If PictureBox1.Visible Then
             PictureBox1.Image = SystemIcons.Exclamation.ToBitmap
             LblMessage.Left = PictureBox1.Right + 10

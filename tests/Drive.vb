@@ -119,6 +119,21 @@ Friend Module Drive
         Return lecture & message
     End Function
 
+    ''' <summary>In step-up, picks the password for the stage's button and answers the stage to its end; returns the end message.</summary>
+    Friend Function RunWithPassword(main As FormMain, stage As Integer, password As String) As String
+        Dim ended As String = Nothing
+        WhenOpen(Of DialogPassWord)(Sub(d)
+                                        d.ComboBox1.Text = password
+                                        d.OK_Button.PerformClick()
+                                    End Sub)
+        WhenOpen(Of FormCalc)(Sub(calc)
+                                  ended = Finish(calc, stage)
+                                  calc.Close()
+                              End Sub)
+        StageButton(main, stage).PerformClick()
+        Return ended
+    End Function
+
     ''' <summary>Raises a protected event method such as OnMouseDown or OnKeyPress, as the user's input would.</summary>
     Friend Sub Raise(target As Control, method As String, e As EventArgs)
         GetType(Control).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})

@@ -6,6 +6,9 @@ Public Class JobTests
     Private Shared ReadOnly ScoreNames As String() = {"KnowledgeScore", "AddScore", "ChangingSubToAddScore", "NonBracketsEqScore",
         "CalcNonBracketsScore", "MltScore", "PowerScore", "DivScore", "FourRulesScore"}
 
+    ''' <summary>Each calculation stage with its number of questions.</summary>
+    Public Shared ReadOnly Property Stages As New TheoryData(Of Integer, Integer) From {{2, 20}, {3, 12}, {4, 12}, {5, 12}, {6, 20}, {7, 12}, {8, 20}, {9, 18}}
+
     Private Shared Function Parts(name As String) As String
         Return Path.Combine(Application.StartupPath, "Parts", name)
     End Function
@@ -67,14 +70,7 @@ Public Class JobTests
     End Sub
 
     <Theory>
-    <InlineData(2, 20)>
-    <InlineData(3, 12)>
-    <InlineData(4, 12)>
-    <InlineData(5, 12)>
-    <InlineData(6, 20)>
-    <InlineData(7, 12)>
-    <InlineData(8, 20)>
-    <InlineData(9, 18)>
+    <MemberData(NameOf(Stages))>
     Public Sub Calculation_stage_runs_to_its_score(stage As Integer, count As Integer)
         OnUi(Sub()
                  Dim main = OpenMain()
@@ -167,16 +163,7 @@ Public Class JobTests
                  Assert.Equal({"無許可"}, seen)
                  Assert.Equal(Color.DeepSkyBlue, main.Btn2.BackColor)
                  ' The right one opens the stage, whose end issues the next password.
-                 Dim ended As String = Nothing
-                 WhenOpen(Of DialogPassWord)(Sub(d)
-                                                 d.ComboBox1.Text = "Thales"
-                                                 d.OK_Button.PerformClick()
-                                             End Sub)
-                 WhenOpen(Of FormCalc)(Sub(calc)
-                                           ended = Finish(calc, 2)
-                                           calc.Close()
-                                       End Sub)
-                 main.Btn2.PerformClick()
+                 Dim ended = RunWithPassword(main, 2, "Thales")
                  Assert.Contains("「Pythagoras」", ended)
                  Assert.Equal(2, StageClear)
                  Assert.Equal(2, App.Settings.StageClear)

@@ -2,14 +2,7 @@
 Public Class RuleTests
 
     <Theory>
-    <InlineData(2, 20)>
-    <InlineData(3, 12)>
-    <InlineData(4, 12)>
-    <InlineData(5, 12)>
-    <InlineData(6, 20)>
-    <InlineData(7, 12)>
-    <InlineData(8, 20)>
-    <InlineData(9, 18)>
+    <MemberData(NameOf(JobTests.Stages), MemberType:=GetType(JobTests))>
     Public Sub Every_question_yields_its_answer(stage As Integer, count As Integer)
         For run = 1 To 25
             Dim g As Object = {New GetQuesAdd, New GetQuesChangeSubToAdd, New GetQuesRemoveBrackets, New GetQuesNonBracketsCalc,
@@ -24,16 +17,7 @@ Public Class RuleTests
     Public Sub Clearing_stage_9_in_step_up_ends_step_up()
         OnUi(Sub()
                  Dim main = OpenMain(stepUp:=True, stageClear:=8)
-                 Dim ended As String = Nothing
-                 WhenOpen(Of DialogPassWord)(Sub(d)
-                                                 d.ComboBox1.Text = "Gauss"
-                                                 d.OK_Button.PerformClick()
-                                             End Sub)
-                 WhenOpen(Of FormCalc)(Sub(calc)
-                                           ended = Finish(calc, 9)
-                                           calc.Close()
-                                       End Sub)
-                 main.Btn9.PerformClick()
+                 Dim ended = RunWithPassword(main, 9, "Gauss")
                  Assert.Contains("全ステージすべてクリア", ended)
                  Assert.Equal((0, 0), (StageClear, App.Settings.StageClear))
                  Assert.False(StepUp OrElse App.Settings.StepUp)
