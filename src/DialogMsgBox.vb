@@ -14,10 +14,8 @@ Public Class DialogMsgBox
         ' It speaks for this showing only, since the default instance serves the next caller too.
         PictureBox1.Visible = (CStr(Me.Tag) = "Exclamation")
         Me.Tag = Nothing
-        If PictureBox1.Visible Then
-            PictureBox1.Image = SystemIcons.Exclamation.ToBitmap
-            LblMessage.Left = PictureBox1.Right + 10
-        End If
+        If PictureBox1.Visible Then PictureBox1.Image = SystemIcons.Exclamation.ToBitmap
+        LblMessage.Left = If(PictureBox1.Visible, PictureBox1.Right + 10, PictureBox1.Left)
         ' The dialog fits the message; the buttons are anchored to the bottom right.
         Me.ClientSize = New Size(Math.Max(LblMessage.Right, TableLayoutPanel1.Width) + 20,
                                  LblMessage.Bottom + TableLayoutPanel1.Height + 24)
