@@ -189,6 +189,8 @@ Public Class FormCalc
         '
         If QuesNmbr = Question.Count - 1 Then
             'テストおしまいでセーブ
+            ' The stage is over whichever way the end dialog is closed, so the last answer is judged once.
+            IsOver = True
             Dim S As Integer = CorrectN * 100 \ Question.Count
             '
             SettingsSave(S)
@@ -199,8 +201,7 @@ Public Class FormCalc
                     With DialogMsgBox
                         .Text = "パスワード発行"
                         .LblMessage.Text = "得点：" & S & "点" & vbCrLf & PSentence & vbCrLf & "覚えておいてください。"
-                        ' The stage locks and progress is recorded only when the dialog returns
-                        ' OK.
+                        ' Progress is recorded only when the dialog returns OK.
                         Select Case .ShowDialog(Me)
                             Case Windows.Forms.DialogResult.OK
                                 IsOver = True

@@ -13,7 +13,7 @@ Public Class FormKnowledge
     Dim CorrectC As Integer
     Dim IsOver As Boolean
 
-    Private Sub Knowledge_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.Closed
+    Private Sub Knowledge_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         txtResult.Text = ""
     End Sub
 
@@ -40,7 +40,7 @@ Public Class FormKnowledge
         Dim words() As String
 
         '配列の最大値を計算する
-        Dim dataMaxNum As Integer = UBound(My.Computer.FileSystem.OpenTextFileReader(System.Windows.Forms.Application.StartupPath & "\Parts\数学.csv").ReadToEnd.Split(vbCrLf))
+        Dim dataMaxNum As Integer = System.IO.File.ReadAllLines(System.Windows.Forms.Application.StartupPath & "\Parts\数学.csv").Length
         '配列の要素数を設定する
         ReDim Question(0 To dataMaxNum - 1)
         ReDim RightAnswer(0 To dataMaxNum - 1)
@@ -102,6 +102,8 @@ Public Class FormKnowledge
             rb.Checked = False
 
             If SetNmbr + 1 = LastNmbr Then
+                ' The quiz is over whichever way the end dialog is closed, so the last answer counts once.
+                IsOver = True
                 ' Integer division truncates, e.g. 7 right of 9 gives 700 \ 9 = 77.
                 Dim Score As Integer = (100 * CorrectC) \ LastNmbr
                 My.Settings.KnowledgeScore = Score
@@ -109,7 +111,7 @@ Public Class FormKnowledge
                     With DialogMsgBox
                         .Text = "パスワード発行"
                         .LblMessage.Text = "得点：" & Score & "点" & vbCrLf & "「加法」へのパスワードは「Thales」です。" & vbCrLf & "覚えておいてください。"
-                        ' Only OK ends the quiz; otherwise the last question stays answerable.
+                        ' Progress is recorded only when the dialog returns OK.
                         If .ShowDialog(Me) = DialogResult.OK Then
                             StageClear = StageNumber
                             My.Settings.StageClear = StageNumber

@@ -85,12 +85,12 @@ Friend Module Drive
         Return DirectCast(main.Controls("Btn" & stage), Button)
     End Function
 
-    ''' <summary>Answers the open drill to its end with right answers; returns the end dialog's message, OK pressed.</summary>
-    Friend Function Finish(calc As FormCalc, stage As Integer, Optional hints As List(Of String) = Nothing) As String
+    ''' <summary>Answers the open drill to its end with right answers; returns the end dialog's message, OK pressed (or × with closeBox).</summary>
+    Friend Function Finish(calc As FormCalc, stage As Integer, Optional hints As List(Of String) = Nothing, Optional closeBox As Boolean = False) As String
         Dim message As String = Nothing
         WhenOpen(Of DialogMsgBox)(Sub(d)
                                       message = d.LblMessage.Text
-                                      d.OK_Button.PerformClick()
+                                      If closeBox Then d.Close() Else d.OK_Button.PerformClick()
                                   End Sub)
         For i = 1 To 30
             If message IsNot Nothing Then Exit For

@@ -66,6 +66,28 @@ Public Class JobTests
                  Assert.Equal(1, StageClear)
                  Assert.Equal(1, App.Settings.StageClear)
                  Assert.Equal(100, App.Settings.KnowledgeScore)
+                 ' In free pass, from a data file whose last line has no line break: closing the end dialog with × ends
+                 ' the quiz too, so a further click counts nothing.
+                 Dim csv = Parts("数学.csv"), saved = File.ReadAllBytes(csv), counted As String = Nothing
+                 Try
+                     File.WriteAllText(csv, String.Join(vbCrLf, rows.Take(2).Select(Function(r) String.Join(",", r))), Text.Encoding.GetEncoding("Shift-JIS"))
+                     main = OpenMain()
+                     WhenOpen(Of FormKnowledge)(Sub(k)
+                                                    WhenOpen(Of DialogMsgBox)(Sub(d) d.Close())
+                                                    For i = 1 To 3
+                                                        Dim again = If(i = 3, WhenOpen(Of DialogMsgBox)(Sub(d) d.Close()), Nothing)
+                                                        If k.rbA.Text = right(k.txtQuest.Text) Then k.rbA.Checked = True Else k.rbB.Checked = True
+                                                        again?.Dispose()
+                                                    Next
+                                                    counted = k.LbRAN.Text
+                                                    k.Close()
+                                                End Sub)
+                     main.Btn1.PerformClick()
+                 Finally
+                     File.Delete(csv)
+                     File.WriteAllBytes(csv, saved)
+                 End Try
+                 Assert.Equal(("問題数2    正答数 2", 100), (counted, App.Settings.KnowledgeScore))
              End Sub)
     End Sub
 
@@ -129,7 +151,12 @@ Public Class JobTests
                          calc.btnJudge.PerformClick()
                          Assert.EndsWith("○　" & q & right & vbCrLf, calc.txtResult.Text)
                          Assert.Equal("問題数2    正答数 1", calc.LblCorrect.Text)
-                         ended = Finish(calc, 2)
+                         ' The end dialog closed with × ends the drill too: judging again counts nothing.
+                         ended = Finish(calc, 2, closeBox:=True)
+                         Dim again = WhenOpen(Of DialogMsgBox)(Sub(d) d.Close())
+                         calc.btnJudge.PerformClick()
+                         again.Dispose()
+                         Assert.Equal("問題数20    正答数 19", calc.LblCorrect.Text)
                          calc.Close()
                      End Sub)
                  main.Btn2.PerformClick()
