@@ -161,12 +161,14 @@ Public Class FormMain
                 If dad = DialogResult.OK Then
                     If ComboBoxText = "Euclid" Then
                         ' Stages 4 and 5 show the lecture first. The calculation dialog opens only
-                        ' when the lecture returns OK.
+                        ' when the lecture returns OK; otherwise the colour reverts.
                         If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
                             DlgVals.ShowDialog(Me)
                             If DlgVals.DialogResult = DialogResult.Cancel And StageClear = 3 Then
                                 Btn4.BackColor = Color.DeepSkyBlue
                             End If
+                        Else
+                            Btn4.BackColor = Color.DeepSkyBlue
                         End If
                     Else
                         MsgBox("パスワードが違います。", MsgBoxStyle.OkOnly, "無許可")
@@ -178,11 +180,11 @@ Public Class FormMain
             End If
         Else
             Btn4.BackColor = Color.DodgerBlue
-            ' The colour is reset only inside the OK branch, so it depends on the lecture result.
+            ' The stage opens only when the lecture returns OK; the colour is reset either way.
             If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
                 DlgVals.ShowDialog(Me)
-                Btn4.BackColor = Color.DeepSkyBlue
             End If
+            Btn4.BackColor = Color.DeepSkyBlue
         End If
     End Sub
 
@@ -202,6 +204,8 @@ Public Class FormMain
                             If DlgVals.DialogResult = DialogResult.Cancel And StageClear = 4 Then
                                 Btn5.BackColor = Color.DeepSkyBlue
                             End If
+                        Else
+                            Btn5.BackColor = Color.DeepSkyBlue
                         End If
                     Else
                         MsgBox("パスワードが違います。", MsgBoxStyle.OkOnly, "無許可")
@@ -215,8 +219,8 @@ Public Class FormMain
             Btn5.BackColor = Color.DodgerBlue
             If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
                 DlgVals.ShowDialog(Me)
-                Btn5.BackColor = Color.DeepSkyBlue
             End If
+            Btn5.BackColor = Color.DeepSkyBlue
         End If
     End Sub
 

@@ -202,7 +202,7 @@ Public Class GetQuesFourRules
         c = 1
         '絶対値2つの差が1でない＆同符号どちらかが1と等しい＆符号が一致
 
-        Do Until (b + c <> 0 And Math.Abs(a + b) <> 1) And
+        Do Until (b + c <> 0 And Math.Abs(b + c) <> 1) And
                      Math.Abs(b) <> Math.Abs(c) And
                      ((b > 0 And c < 0 And Math.Abs(b) < Math.Abs(c)) Or (b < 0 And (c < 0 Or c > 0)))
             b = Sign() * cRnd.Next(2, 10)

@@ -101,12 +101,11 @@ Public Class GetQuesPower
         '6問目
         t = cRnd.Next(1, 5)
         If t >= 1 And t <= 3 Then
-            B = cRnd.Next(3, 4)
+            B = cRnd.Next(3, 5)
         ElseIf t = 4 Then
             B = 3
         End If
         N = CStr(t)
-        B = cRnd.Next(3, 5)
 
         Select Case B
             Case 3
