@@ -25,11 +25,11 @@ Public Class FormCalc
         '
         Me.AcceptButton = btnJudge
         '
-        For Each buton In {Btn0, Btn1, Btn2, Btn3, Btn4, Btn5, Btn6, Btn7, Btn8, Btn9, BtnLB, BtnRB, BtnPlus, BtnMinus, BtnBS}
-            buton.BackColor = FormColor
-            buton.ForeColor = StringsColor
+        For Each btn In {Btn0, Btn1, Btn2, Btn3, Btn4, Btn5, Btn6, Btn7, Btn8, Btn9, BtnLB, BtnRB, BtnPlus, BtnMinus, BtnBS}
+            btn.BackColor = FormColor
+            btn.ForeColor = StringsColor
             '
-            AddHandler buton.Click, AddressOf TenKeyClick
+            AddHandler btn.Click, AddressOf TenKeyClick
         Next
         '
 
@@ -121,7 +121,7 @@ Public Class FormCalc
                 Dim QP As New GetQuesPower
                 Question = QP.ResultQuestion
                 Answer = QP.ResultAnswer
-                Hint = QP.ResultHInt
+                Hint = QP.ResultHint
                 WithHint = True
             Case 8 '除法
                 Dim QD As New GetQuesDiv

@@ -284,8 +284,8 @@ Public Class GetQuesFourRules
         Answer.Add((a + b) \ c)
         Hint.Add("(  )の中を先に計算します。")
 
-        Dim _CHoice As Integer = cRnd.Next(1, 5)
-        Select Case _CHoice
+        Dim Choice As Integer = cRnd.Next(1, 5)
+        Select Case Choice
             Case 1
                 b = 4
                 a = 2
@@ -322,8 +322,8 @@ Public Class GetQuesFourRules
         Question.Add(sA & "×" & sB & "²" & sC & "=")
         Answer.Add(a * b ^ 2 + c)
         Hint.Add("累乗、乗法の順に計算します。")
-        _CHoice = cRnd.Next(1, 10)
-        Select Case _CHoice
+        Choice = cRnd.Next(1, 10)
+        Select Case Choice
             Case 1
                 a = 32
                 b = 4
@@ -411,8 +411,8 @@ Public Class GetQuesFourRules
         Question.Add(sA & "-" & sB & "²" & "×" & sC & "=")
         Answer.Add(a - b ^ 2 * c)
         Hint.Add("累乗、乗法の順に計算します。")
-        _CHoice = cRnd.Next(1, 5)
-        Select Case _CHoice
+        Choice = cRnd.Next(1, 5)
+        Select Case Choice
             Case 1
                 b = 1
                 c = 3
@@ -441,14 +441,13 @@ Public Class GetQuesFourRules
         Else
             sC = "(" & CStr(c) & ")"
         End If
-        _CHoice = cRnd.Next(1, 3)
         Question.Add(sA & "+" & "(" & "-" & sB & "²" & ")" & "×" & sC & "=")
         ' VB's unary minus binds looser than ^, so -b ^ 2 is -(b²) and matches the shown "(-b²)":
         ' b=2, c=-3 gives a + (-4)(-3) = a + 12.
         Answer.Add((a + -b ^ 2 * c))
         Hint.Add("累乗、乗法の順に計算します。")
-        _CHoice = cRnd.Next(1, 5)
-        Select Case _CHoice
+        Choice = cRnd.Next(1, 5)
+        Select Case Choice
             Case 1
                 b = 1
                 c = 3
@@ -477,7 +476,6 @@ Public Class GetQuesFourRules
         Else
             sC = "(" & CStr(c) & ")"
         End If
-        _CHoice = cRnd.Next(1, 3)
         Question.Add(sA & "-" & "(" & "-" & sB & "²" & ")" & "×" & sC & "=")
         Answer.Add((a - -b ^ 2 * c))
         Hint.Add("累乗、乗法の順に計算します。")
@@ -496,28 +494,26 @@ Public Class GetQuesFourRules
     Private Sub Shuffle()
         Dim a As String
         Dim sA As String
-        Dim _Choice As Integer
-        Dim _Random As New Random
+        Dim Choice As Integer
+        Dim NewRandom As New Random
         For i As Integer = 0 To Question.Count - 1
-            _Choice = _Random.Next(0, Question.Count - i)
+            Choice = NewRandom.Next(0, Question.Count - i)
 
             '交換処理
-            a = Question.Item(_Choice)
-            Question.Item(_Choice) = Question.Item(Question.Count - 1 - i)
+            a = Question.Item(Choice)
+            Question.Item(Choice) = Question.Item(Question.Count - 1 - i)
             Question.Item(Question.Count - 1 - i) = a
 
-            sA = Answer.Item(_Choice)
-            Answer.Item(_Choice) = Answer.Item(Question.Count - 1 - i)
+            sA = Answer.Item(Choice)
+            Answer.Item(Choice) = Answer.Item(Question.Count - 1 - i)
             Answer.Item(Question.Count - 1 - i) = sA
 
         Next i
     End Sub
     Private Function Sign() As Integer
-        Dim _Output As Integer
         ' Next(0, 10) yields 0..9, five even and five odd exponents, so +1 and -1 are equally
         ' likely.
-        _Output = CInt((-1) ^ cRnd.Next(0, 10))
-        Return _Output
+        Return CInt((-1) ^ cRnd.Next(0, 10))
     End Function
 
 
@@ -538,36 +534,36 @@ Public Class GetQuesMult
     End Function
 
     Private Sub GetQuestion()
-        Dim _QC As Integer
-        Dim _CHoice As Integer
+        Dim Index As Integer
+        Dim Choice As Integer
         Dim sA As String
         Dim sB As String
         For i As Integer = 0 To QC - 1
-            _CHoice = cRnd.Next(0, 10)
+            Choice = cRnd.Next(0, 10)
             ' The magnitude is 1..11 and the sign comes from an even or odd exponent; the Double
             ' result is converted back with CInt.
-            Dim a = CInt((-1) ^ _CHoice * cRnd.Next(1, 12))
-            _CHoice = cRnd.Next(0, 10)
-            Dim b = CInt((-1) ^ _CHoice * cRnd.Next(1, 12))
+            Dim a = CInt((-1) ^ Choice * cRnd.Next(1, 12))
+            Choice = cRnd.Next(0, 10)
+            Dim b = CInt((-1) ^ Choice * cRnd.Next(1, 12))
             sA = SignAdd(a)
             sB = SignAdd(b)
-            Dim questionTweet = "(" & sA & ")×(" & sB & ")="
-            Question.Add(questionTweet)
+            Dim q = "(" & sA & ")×(" & sB & ")="
+            Question.Add(q)
             Answer.Add(CStr(a * b))
         Next i
-        _QC = cRnd.Next(0, QC)
-        Dim R = Question.Item(_QC)
+        Index = cRnd.Next(0, QC)
+        Dim R = Question.Item(Index)
         ' Removing at the same index from both lists keeps questions and answers aligned, and
         ' adding the zero question back leaves the total at QC.
-        Question.RemoveAt(_QC)
-        Answer.RemoveAt(_QC)
+        Question.RemoveAt(Index)
+        Answer.RemoveAt(Index)
         ' The removed question looks like "(+3)×(-5)="; with "=" dropped, the split on "×" gives
         ' exactly two parts because SignAdd output holds only signs and digits. One part becomes
         ' "0", e.g. "0×(-5)=" with answer "0".
         R = R.Replace("=", "")
         Dim X = R.Split(CChar("×"))
-        _QC = cRnd.Next(0, X.Length)
-        X(_QC) = "0"
+        Index = cRnd.Next(0, X.Length)
+        X(Index) = "0"
         R = X(0) & "×" & X(1) & "="
         Question.Add(R)
         Answer.Add("0")
@@ -577,21 +573,21 @@ Public Class GetQuesMult
     Private Sub Shuffle()
         Dim a As String
         Dim sA As String
-        Dim _Choice As Integer
-        Dim _Random As New Random
+        Dim Choice As Integer
+        Dim NewRandom As New Random
         For i As Integer = 0 To Question.Count - 1
             ' Each pass picks from the not-yet-fixed front part and swaps it into the last unfixed
             ' slot; Question and Answer are swapped at the same indices so each answer stays with
             ' its question.
-            _Choice = _Random.Next(0, Question.Count - i)
+            Choice = NewRandom.Next(0, Question.Count - i)
 
             '交換処理
-            a = Question.Item(_Choice)
-            Question.Item(_Choice) = Question.Item(Question.Count - 1 - i)
+            a = Question.Item(Choice)
+            Question.Item(Choice) = Question.Item(Question.Count - 1 - i)
             Question.Item(Question.Count - 1 - i) = a
 
-            sA = Answer.Item(_Choice)
-            Answer.Item(_Choice) = Answer.Item(Question.Count - 1 - i)
+            sA = Answer.Item(Choice)
+            Answer.Item(Choice) = Answer.Item(Question.Count - 1 - i)
             Answer.Item(Question.Count - 1 - i) = sA
 
         Next i

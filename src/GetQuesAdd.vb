@@ -23,8 +23,8 @@ Public Class GetQuesAdd
         ' adds 17 more for 20 in all.
         Dim num1 As Integer = Sign() * cRnd.Next(1, 10)
 
-        Dim Bnum1 As String = WithBracket(num1)
-        Question.Add(Bnum1 & "+0=")
+        Dim BNum1 As String = WithBracket(num1)
+        Question.Add(BNum1 & "+0=")
         Answer.Add((num1 + 0).ToString)
 
         Dim num2 As Integer = Sign() * cRnd.Next(1, 10)
@@ -34,9 +34,9 @@ Public Class GetQuesAdd
 
         num1 = Sign() * cRnd.Next(1, 10)
         num2 = -1 * num1
-        Bnum1 = WithBracket(num1)
+        BNum1 = WithBracket(num1)
         BNum2 = WithBracket(num2)
-        Question.Add(Bnum1 & "+" & BNum2 & "=")
+        Question.Add(BNum1 & "+" & BNum2 & "=")
         Answer.Add((num1 + num2).ToString)
 
         For i As Integer = 4 To QC
@@ -53,9 +53,9 @@ Public Class GetQuesAdd
 
             End While
 
-            Bnum1 = WithBracket(num1)
+            BNum1 = WithBracket(num1)
             BNum2 = WithBracket(num2)
-            Question.Add(Bnum1 & "+" & BNum2 & "=")
+            Question.Add(BNum1 & "+" & BNum2 & "=")
             Answer.Add((num1 + num2).ToString)
         Next
         Shuffle()
@@ -79,25 +79,21 @@ Public Class GetQuesAdd
     ''' (-1)^n with n in 0..9 is +1 or -1 with equal chance.
     ''' </summary>
     Private Function Sign() As Integer
-        Dim SignValue As Integer =
-                CType(Math.Pow(CDbl(-1), cRnd.Next(0, 10)), Integer)
-        SignValue = SignValue
-        Return SignValue
+        Return CType(Math.Pow(-1, cRnd.Next(0, 10)), Integer)
     End Function
     ''' <summary>
     ''' Positive gives "(+5)", negative "(-5)", zero a bare "0"; answers stay plain integers.
     ''' </summary>
     Private Function WithBracket(N As Integer) As String
-        Dim Bnum1 As String
+        Dim BNum1 As String
 
         If N > 0 Then
-            Bnum1 = "(+" & N & ")"
+            BNum1 = "(+" & N & ")"
         ElseIf N < 0 Then
-            Bnum1 = "(" & N & ")"
-        Else Bnum1 = CStr(N)
+            BNum1 = "(" & N & ")"
+        Else BNum1 = CStr(N)
         End If
 
-        Bnum1 = Bnum1
-        Return Bnum1
+        Return BNum1
     End Function
 End Class

@@ -24,7 +24,7 @@ Public Class GetQuesDiv
             Dim n As Integer = cRnd.Next(0, 10)
             While num1 = 0
                 ' The divisor is ±2 to ±9, its sign drawn once before this loop.
-                num1 = CType(Math.Pow(CDbl(-1), n) * cRnd.Next(2, 10), Integer)
+                num1 = CType(Math.Pow(-1, n) * cRnd.Next(2, 10), Integer)
             End While
             Dim Bnum1 As String = SignAdd(num1.ToString)
 
@@ -33,7 +33,7 @@ Public Class GetQuesDiv
             ' The sign of num2 is fixed; only its magnitude is redrawn until it is a multiple of
             ' num1 with quotient magnitude 1 to 9. 81 = 9×9 bounds Next(1, 82).
             While (Not (num2 = 1) And num2 Mod num1 = 0 And Math.Abs(num2 \ num1) < 10) = False
-                num2 = CType(Math.Pow(CDbl(-1), n) * cRnd.Next(1, 82), Integer)
+                num2 = CType(Math.Pow(-1, n) * cRnd.Next(1, 82), Integer)
             End While
 
             Dim Bnum2 As String = SignAdd(num2.ToString)
@@ -43,7 +43,7 @@ Public Class GetQuesDiv
             Answer.Add((num2 \ num1).ToString)
 
             No = No + 1
-        Loop While No <= 19
+        Loop While No <= QC - 1
         Shuffle()
     End Sub
 

@@ -35,29 +35,29 @@ Public Class GetQuesNonBracketsCalc
         Dim Num3 As String
         Dim Num4 As String
         Dim M As String
-        Dim ErrorNum As Integer
+        Dim SignNum As Integer
 
         For Q = 0 To QC - 1
 
             ' (-1) raised to a random 0..9 gives +1 or -1, which sets the term's sign.
-            ErrorNum = Math.Pow(-1, cRnd.Next(0, 10))
-            A = ErrorNum * cRnd.Next(1, 12)
-            ErrorNum = Math.Pow(-1, cRnd.Next(0, 10))
+            SignNum = Math.Pow(-1, cRnd.Next(0, 10))
+            A = SignNum * cRnd.Next(1, 12)
+            SignNum = Math.Pow(-1, cRnd.Next(0, 10))
             ' Once an earlier term is above 9, this term stays within 1..9 in size.
             If A > 9 Then
-                B = ErrorNum * cRnd.Next(1, 10)     'プラスマイナス
+                B = SignNum * cRnd.Next(1, 10)     'プラスマイナス
             Else
-                B = ErrorNum * cRnd.Next(1, 12)
+                B = SignNum * cRnd.Next(1, 12)
             End If
-            ErrorNum = Math.Pow(-1, cRnd.Next(0, 10))
+            SignNum = Math.Pow(-1, cRnd.Next(0, 10))
             If A > 9 Or B > 9 Then
-                C = ErrorNum * cRnd.Next(1, 10)
+                C = SignNum * cRnd.Next(1, 10)
             Else
-                C = ErrorNum * cRnd.Next(1, 12)
+                C = SignNum * cRnd.Next(1, 12)
             End If
-            ErrorNum = Math.Pow(-1, cRnd.Next(0, 10))
-            If A > 9 Or B > 9 Or C > 9 Then D = ErrorNum * cRnd.Next(1, 10) _
-            Else D = ErrorNum * cRnd.Next(1, 12)
+            SignNum = Math.Pow(-1, cRnd.Next(0, 10))
+            If A > 9 Or B > 9 Or C > 9 Then D = SignNum * cRnd.Next(1, 10) _
+            Else D = SignNum * cRnd.Next(1, 12)
 
             ' The first term is written without a plus sign. Later terms get an explicit sign from
             ' SignAdd.
@@ -80,13 +80,13 @@ Public Class GetQuesNonBracketsCalc
                     ' A four-term sum beyond ±20 has its largest or most negative term flipped.
                     ' For example, 11+9+5+3 = 28 becomes -11+9+5+3 = 6.
                     If A + B + C + D > 20 Then '合計値が20より大きいとき
-                        Dim List() As Integer = {A, B, C, D}
-                        Dim MID As Integer = List.Max
-                        Mark = Array.IndexOf(List, MID)
+                        Dim Terms() As Integer = {A, B, C, D}
+                        Dim Extreme As Integer = Terms.Max
+                        Mark = Array.IndexOf(Terms, Extreme)
                     ElseIf A + B + C + D < -20 Then
-                        Dim List() As Integer = {A, B, C, D}
-                        Dim MID As Integer = List.Min
-                        Mark = Array.IndexOf(List, MID)
+                        Dim Terms() As Integer = {A, B, C, D}
+                        Dim Extreme As Integer = Terms.Min
+                        Mark = Array.IndexOf(Terms, Extreme)
                     Else
                         GoTo AddQuestion
                     End If

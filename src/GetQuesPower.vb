@@ -22,7 +22,7 @@ Public Class GetQuesPower
         Return Answer.ToArray
     End Function
 
-    Function ResultHInt()
+    Function ResultHint()
         Return Hint.ToArray
     End Function
 

@@ -25,18 +25,18 @@ Public Class GetQuesRemoveBrackets
     Private Sub GetQuestion()
 
         '数値をいくつ使うか
-        Dim List1(QC - 1) As Integer
+        Dim Term1(QC - 1) As Integer
         Dim n As Integer
         For n = 0 To QC - 1
             ' First terms use each size from 1 to 12 exactly once.
-            List1(n) = n + 1
+            Term1(n) = n + 1
         Next
 
         '1からQC+1までの数字を作成し、ランダムに並び替える
-        Dim sou1 As Integer() = Enumerable.Range(1, QC + 1).OrderBy(Function(u) System.Guid.NewGuid).ToArray()
+        Dim Term2 As Integer() = Enumerable.Range(1, QC + 1).OrderBy(Function(u) System.Guid.NewGuid).ToArray()
         ' Only the first twelve of the thirteen shuffled values are read, so no size repeats
         ' within a column.
-        Dim sou2 As Integer() = Enumerable.Range(1, QC + 1).OrderBy(Function(u) System.Guid.NewGuid).ToArray()
+        Dim Term3 As Integer() = Enumerable.Range(1, QC + 1).OrderBy(Function(u) System.Guid.NewGuid).ToArray()
 
         '正、負を決めるため
         Dim PN As Integer
@@ -46,33 +46,33 @@ Public Class GetQuesRemoveBrackets
             '50パーでプラスマイナス決定
             PN = cRnd.Next(0, 2)
             ' (-1) raised to 0 or 1 flips the sign half the time.
-            List1(i) = Math.Pow(-1, PN) * List1(i)
+            Term1(i) = Math.Pow(-1, PN) * Term1(i)
             PN = cRnd.Next(0, 2)
-            sou1(i) = Math.Pow(-1, PN) * sou1(i)
+            Term2(i) = Math.Pow(-1, PN) * Term2(i)
             PN = cRnd.Next(0, 2)
-            sou2(i) = Math.Pow(-1, PN) * sou2(i)
+            Term3(i) = Math.Pow(-1, PN) * Term3(i)
 
             Dim Cha1, Cha2, Cha3 As String
             '負の項は()を付ける'
             '正の項は+記号を付ける
-            If List1(i) < 0 Then
-                Cha1 = "(" & CStr(List1(i)) & ")"
-            ElseIf List1(i) = 0 Then
-                Cha1 = CStr(List1(i))
+            If Term1(i) < 0 Then
+                Cha1 = "(" & CStr(Term1(i)) & ")"
+            ElseIf Term1(i) = 0 Then
+                Cha1 = CStr(Term1(i))
             Else
-                Cha1 = "(" & "+" & CStr(List1(i)) & ")"
+                Cha1 = "(" & "+" & CStr(Term1(i)) & ")"
             End If
 
-            If sou1(i) < 0 Then
-                Cha2 = "(" & CStr(sou1(i)) & ")"
+            If Term2(i) < 0 Then
+                Cha2 = "(" & CStr(Term2(i)) & ")"
             Else
-                Cha2 = "(" & "+" & CStr(sou1(i)) & ")"
+                Cha2 = "(" & "+" & CStr(Term2(i)) & ")"
             End If
 
-            If sou2(i) < 0 Then
-                Cha3 = "(" & CStr(sou2(i)) & ")"
+            If Term3(i) < 0 Then
+                Cha3 = "(" & CStr(Term3(i)) & ")"
             Else
-                Cha3 = "(" & "+" & CStr(sou2(i)) & ")"
+                Cha3 = "(" & "+" & CStr(Term3(i)) & ")"
             End If
 
             '記号の種類を決定
