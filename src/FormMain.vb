@@ -4,12 +4,9 @@
 ''' </summary>
 Public Class FormMain
     Private mousePoint As Point
-    Private Sub MainForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'メイン画面初期化
         '有効な学習者フォーム色設定
-        Dim Up As Boolean = True
-        Dim X0, Y0 As Integer
-        X0 = 50 : Y0 = 50
         FormColor = My.Settings.FormColor
         StringsColor = My.Settings.StringsColor
         Style = My.Settings.Style
@@ -24,11 +21,10 @@ Public Class FormMain
                 Me.miホワイトボード風.Checked = True
         End Select
         Sound = My.Settings.Sound
-        ' Up is simply True, so this checks exactly one of the two sound items.
         Select Case Sound
             Case False
                 Me.SoundOff.Checked = True
-            Case Up
+            Case True
                 Me.SoundOn.Checked = True
         End Select
 
@@ -36,7 +32,7 @@ Public Class FormMain
         Select Case StepUp
             Case False
                 Me.miFreePass.Checked = True
-            Case Up
+            Case True
                 Me.miStepUp.Checked = True
         End Select
 
@@ -44,7 +40,7 @@ Public Class FormMain
         Me.StartPosition = FormStartPosition.Manual
         ' StartPosition must be Manual, otherwise Location would be ignored and the form would not
         ' open at (50,50).
-        Me.Location = New Point(X0, Y0)
+        Me.Location = New Point(50, 50)
         'メニューボタン作成
         Dim aBtns() As Button = {Me.Btn1, Me.Btn2, Me.Btn3, _
                      Me.Btn4, Me.Btn5, Me.Btn6, _
@@ -75,8 +71,7 @@ Public Class FormMain
             MyDlg.ShowDialog(Me)
             ' In step-up mode the button keeps the cleared colour after the dialog. In free pass
             ' it reverts to the default colour.
-            If StepUp Then
-            Else
+            If Not StepUp Then
                 Btn1.BackColor = Color.DeepSkyBlue
             End If
         End If
@@ -91,9 +86,9 @@ Public Class FormMain
             ' number. Clicking a cleared stage or one further ahead does nothing.
             If StageClear = 1 Then
                 Btn2.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
-                If dad = DialogResult.OK Then
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
+                If PassWordResult = DialogResult.OK Then
                     ' ComboBoxText is shared state filled by DialogPassWord. Each stage from 2 to
                     ' 9 compares it with its own fixed password.
                     If ComboBoxText = "Thales" Then
@@ -126,9 +121,9 @@ Public Class FormMain
         If StepUp Then
             If StageClear = 2 Then
                 Btn3.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
-                If dad = DialogResult.OK Then
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
+                If PassWordResult = DialogResult.OK Then
                     'パスワード
                     If ComboBoxText = "Pythagoras" Then
                         MyDlg.ShowDialog(Me)
@@ -152,19 +147,19 @@ Public Class FormMain
 
     Private Sub Btn4_click(sender As Object, e As EventArgs) Handles Btn4.Click
         StageNumber = 4
-        Dim DlgVals As New FormCalc
+        Dim MyDlg As New FormCalc
         If StepUp Then
             If StageClear = 3 Then
                 Btn4.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
-                If dad = DialogResult.OK Then
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Euclid" Then
                         ' Stages 4 and 5 show the lecture first. The calculation dialog opens only
                         ' when the lecture returns OK; otherwise the colour reverts.
                         If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
-                            DlgVals.ShowDialog(Me)
-                            If DlgVals.DialogResult = DialogResult.Cancel And StageClear = 3 Then
+                            MyDlg.ShowDialog(Me)
+                            If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 3 Then
                                 Btn4.BackColor = Color.DeepSkyBlue
                             End If
                         Else
@@ -182,7 +177,7 @@ Public Class FormMain
             Btn4.BackColor = Color.DodgerBlue
             ' The stage opens only when the lecture returns OK; the colour is reset either way.
             If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
-                DlgVals.ShowDialog(Me)
+                MyDlg.ShowDialog(Me)
             End If
             Btn4.BackColor = Color.DeepSkyBlue
         End If
@@ -190,18 +185,18 @@ Public Class FormMain
 
     Private Sub Btn5_click(sender As Object, e As EventArgs) Handles Btn5.Click
         StageNumber = 5
-        Dim DlgVals As New FormCalc
+        Dim MyDlg As New FormCalc
         If StepUp Then
             If StageClear = 4 Then
                 Btn5.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
                 'パスワード
-                If dad = DialogResult.OK Then
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Archimedes" Then
                         If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
-                            DlgVals.ShowDialog(Me)
-                            If DlgVals.DialogResult = DialogResult.Cancel And StageClear = 4 Then
+                            MyDlg.ShowDialog(Me)
+                            If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 4 Then
                                 Btn5.BackColor = Color.DeepSkyBlue
                             End If
                         Else
@@ -218,7 +213,7 @@ Public Class FormMain
         Else
             Btn5.BackColor = Color.DodgerBlue
             If DialogLecture.ShowDialog(Me) = DialogResult.OK Then
-                DlgVals.ShowDialog(Me)
+                MyDlg.ShowDialog(Me)
             End If
             Btn5.BackColor = Color.DeepSkyBlue
         End If
@@ -230,10 +225,10 @@ Public Class FormMain
         If StepUp Then
             If StageClear = 5 Then
                 Btn6.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
                 'パスワード
-                If dad = DialogResult.OK Then
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Eratosthenes" Then
                         MyDlg.ShowDialog(Me)
                         If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 5 Then
@@ -260,10 +255,10 @@ Public Class FormMain
         If StepUp Then
             If StageClear = 6 Then
                 Btn7.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
                 'パスワード
-                If dad = DialogResult.OK Then
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Seki" Then
                         MyDlg.ShowDialog(Me)
                         If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 6 Then
@@ -290,10 +285,10 @@ Public Class FormMain
         If StepUp Then
             If StageClear = 7 Then
                 Btn8.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
                 'パスワード
-                If dad = DialogResult.OK Then
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Descartes" Then
                         MyDlg.ShowDialog(Me)
                         If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 7 Then
@@ -320,10 +315,10 @@ Public Class FormMain
         If StepUp Then
             If StageClear = 8 Then
                 Btn9.BackColor = Color.DodgerBlue
-                Dim MyDlaw As New DialogPassWord
-                Dim dad As DialogResult = MyDlaw.ShowDialog(Me)
+                Dim DlgPassWord As New DialogPassWord
+                Dim PassWordResult As DialogResult = DlgPassWord.ShowDialog(Me)
                 'パスワード
-                If dad = DialogResult.OK Then
+                If PassWordResult = DialogResult.OK Then
                     If ComboBoxText = "Gauss" Then
                         MyDlg.ShowDialog(Me)
                         If MyDlg.DialogResult = DialogResult.Cancel And StageClear = 8 Then
@@ -348,7 +343,7 @@ Public Class FormMain
     ''' The form has no border, so it is moved by dragging its surface. This records the grab point
     ''' relative to the form.
     ''' </summary>
-    Private Sub Mainform_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub FormMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         '左ボタンが押されている時
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             'クリック位置を記憶する
@@ -360,7 +355,7 @@ Public Class FormMain
     ''' The form moves by the cursor's offset from the grab point. Pressed at (10,20) and now at
     ''' (15,18), it moves 5 right and 2 up.
     ''' </summary>
-    Private Sub MainForm_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+    Private Sub FormMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         '左ボタンが押されている時
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             'フォーム移動
@@ -463,9 +458,7 @@ Public Class FormMain
                 My.Settings.StepUp = True
                 Me.miFreePass.Checked = False
                 ScoreClear()
-            Else
             End If
-        Else
         End If
     End Sub
 
@@ -504,7 +497,6 @@ Public Class FormMain
                 My.Settings.StageClear = 0
                 ScoreClear()
             End If
-        Else
         End If
     End Sub
 
@@ -549,9 +541,9 @@ Public Class FormMain
     ''' A new score form is created each time, so it shows the settings as they are when opened.
     ''' </summary>
     Private Sub 今回の成績RToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 今回の成績RToolStripMenuItem.Click
-        Dim DlgVals As New FormScore
-        DlgVals.ShowDialog(Me)
-        DlgVals.Dispose()
+        Dim MyDlg As New FormScore
+        MyDlg.ShowDialog(Me)
+        MyDlg.Dispose()
     End Sub
 
 
