@@ -45,13 +45,13 @@ Public Class DialogLecture
     ''' <summary>
     ''' The form has no border, so dragging the form or the label moves it.
     ''' </summary>
-    Private Sub Dialog1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, LblMessage.MouseDown
+    Private Sub DialogLecture_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, LblMessage.MouseDown
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             MousePoint = New Point(e.X, e.Y)
         End If
     End Sub
 
-    Private Sub Dialog1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove, LblMessage.MouseMove
+    Private Sub DialogLecture_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove, LblMessage.MouseMove
         If (e.Button And MouseButtons.Left) = MouseButtons.Left Then
             Me.Left += (e.X - MousePoint.X)
             Me.Top += (e.Y - MousePoint.Y)

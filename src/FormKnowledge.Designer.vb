@@ -27,7 +27,7 @@ Partial Class FormKnowledge
         Me.rbA = New System.Windows.Forms.RadioButton()
         Me.txtQuest = New System.Windows.Forms.TextBox()
         Me.LbInstruction = New System.Windows.Forms.Label()
-        Me.LbRAN = New System.Windows.Forms.Label()
+        Me.LblCorrect = New System.Windows.Forms.Label()
         Me.txtResult = New System.Windows.Forms.TextBox()
         Me.GBAns.SuspendLayout()
         Me.SuspendLayout()
@@ -88,15 +88,15 @@ Partial Class FormKnowledge
         Me.LbInstruction.TabIndex = 16
         Me.LbInstruction.Text = "正しいものを選択肢から選びなさい。"
         '
-        'LbRAN
+        'LblCorrect
         '
-        Me.LbRAN.AutoSize = True
-        Me.LbRAN.Font = New System.Drawing.Font("メイリオ", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.LbRAN.Location = New System.Drawing.Point(341, 11)
-        Me.LbRAN.Name = "LbRAN"
-        Me.LbRAN.Size = New System.Drawing.Size(48, 20)
-        Me.LbRAN.TabIndex = 15
-        Me.LbRAN.Text = "正答数"
+        Me.LblCorrect.AutoSize = True
+        Me.LblCorrect.Font = New System.Drawing.Font("メイリオ", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.LblCorrect.Location = New System.Drawing.Point(341, 11)
+        Me.LblCorrect.Name = "LblCorrect"
+        Me.LblCorrect.Size = New System.Drawing.Size(48, 20)
+        Me.LblCorrect.TabIndex = 15
+        Me.LblCorrect.Text = "正答数"
         '
         'txtResult
         '
@@ -118,7 +118,7 @@ Partial Class FormKnowledge
         Me.Controls.Add(Me.GBAns)
         Me.Controls.Add(Me.txtQuest)
         Me.Controls.Add(Me.LbInstruction)
-        Me.Controls.Add(Me.LbRAN)
+        Me.Controls.Add(Me.LblCorrect)
         Me.Controls.Add(Me.txtResult)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
@@ -135,6 +135,6 @@ Partial Class FormKnowledge
     Friend WithEvents rbA As RadioButton
     Friend WithEvents txtQuest As TextBox
     Friend WithEvents LbInstruction As Label
-    Friend WithEvents LbRAN As Label
+    Friend WithEvents LblCorrect As Label
     Friend WithEvents txtResult As TextBox
 End Class

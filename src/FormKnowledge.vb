@@ -1,7 +1,4 @@
 Imports System.Media
-Imports System.IO
-Imports System.Text
-Imports Microsoft.VisualBasic.FileIO
 
 Public Class FormKnowledge
 
@@ -68,7 +65,7 @@ Public Class FormKnowledge
 
         CorrectC = 0
         LastNmbr = Question.Length
-        LbRAN.Text = "問題数" & SetNmbr & "    正答数 " & CorrectC
+        LblCorrect.Text = "問題数" & SetNmbr & "    正答数 " & CorrectC
         Me.Text = "知識  [ " & LastNmbr.ToString & "問 ]"
         SetQuestion(SetNmbr)
     End Sub
@@ -78,7 +75,7 @@ Public Class FormKnowledge
         Dim rb As RadioButton = CType(sender, RadioButton)
         If IsOver Then Exit Sub
         Dim CorrectSound As New SoundPlayer(System.Windows.Forms.Application.StartupPath & "\Parts\good.wav")
-        Dim Wrongsound As New SoundPlayer(System.Windows.Forms.Application.StartupPath & "\Parts\bad.wav")
+        Dim WrongSound As New SoundPlayer(System.Windows.Forms.Application.StartupPath & "\Parts\bad.wav")
         Dim NextNmbr As Integer
 
         If rb.Checked Then
@@ -90,13 +87,13 @@ Public Class FormKnowledge
                 If Sound Then CorrectSound.Play()
             Else
                 txtResult.SelectedText = "×" & "　"
-                If Sound Then Wrongsound.Play()
+                If Sound Then WrongSound.Play()
             End If
 
             NextNmbr = SetNmbr + 1
             txtResult.SelectedText = Question(SetNmbr) & " ⇒ " & RightAnswer(SetNmbr) & vbCrLf
 
-            LbRAN.Text = "問題数" & NextNmbr & "    正答数 " & CorrectC
+            LblCorrect.Text = "問題数" & NextNmbr & "    正答数 " & CorrectC
 
             System.Threading.Thread.Sleep(1000)
             rb.Checked = False
@@ -144,7 +141,7 @@ Public Class FormKnowledge
 
     End Sub
 
-    Private Sub SetQuestion(ByVal SetNmbr As Object)
+    Private Sub SetQuestion(ByVal SetNmbr As Integer)
         txtQuest.Text = Question(SetNmbr)
         Dim ran As New Random
         ' Next(0, 2) returns 0 or 1, so the right answer lands on either button with equal chance.

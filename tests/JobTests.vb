@@ -79,7 +79,7 @@ Public Class JobTests
                                                         If k.rbA.Text = right(k.txtQuest.Text) Then k.rbA.Checked = True Else k.rbB.Checked = True
                                                         again?.Dispose()
                                                     Next
-                                                    counted = k.LbRAN.Text
+                                                    counted = k.LblCorrect.Text
                                                     k.Close()
                                                 End Sub)
                      main.Btn1.PerformClick()
