@@ -60,8 +60,8 @@ Public Class FormKnowledge
 
         SetNmbr = 0
 
-        AddHandler rbA.CheckedChanged, AddressOf rb_CheckedChanged
-        AddHandler rbB.CheckedChanged, AddressOf rb_CheckedChanged
+        AddHandler rbA.Click, AddressOf rb_Click
+        AddHandler rbB.Click, AddressOf rb_Click
 
         CorrectC = 0
         LastNmbr = Question.Length
@@ -70,7 +70,7 @@ Public Class FormKnowledge
         SetQuestion(SetNmbr)
     End Sub
 
-    Private Sub rb_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub rb_Click(sender As Object, e As EventArgs)
 
         Dim rb As RadioButton = CType(sender, RadioButton)
         If IsOver Then Exit Sub

@@ -46,6 +46,12 @@ Public Class JobTests
                  Dim main = OpenMain(stepUp:=True)
                  App.Settings.KnowledgeScore = 0
                  Dim message As String = Nothing, log As String = Nothing
+                 ' Answers as a mouse click does under Mono: the button takes the focus, which checks it, then is clicked.
+                 Dim choose = Sub(k As FormKnowledge)
+                                  Dim rb = If(k.rbA.Text = right(k.txtQuest.Text), k.rbA, k.rbB)
+                                  rb.Focus()
+                                  rb.PerformClick()
+                              End Sub
                  WhenOpen(Of FormKnowledge)(Sub(k)
                                                 Assert.Equal((main.Right, New Point(50, 50)), (k.Left, main.Location))
                                                 WhenOpen(Of DialogMsgBox)(Sub(d)
@@ -53,8 +59,8 @@ Public Class JobTests
                                                                               d.OK_Button.PerformClick()
                                                                           End Sub)
                                                 For i = 1 To right.Count
-                                                    Dim answer = right(k.txtQuest.Text)
-                                                    If k.rbA.Text = answer Then k.rbA.Checked = True Else k.rbB.Checked = True
+                                                    choose(k)
+                                                    Assert.StartsWith("問題数" & i & " ", k.LblCorrect.Text)
                                                 Next
                                                 log = k.txtResult.Text
                                                 k.Close()
@@ -76,7 +82,7 @@ Public Class JobTests
                                                     WhenOpen(Of DialogMsgBox)(Sub(d) d.Close())
                                                     For i = 1 To 3
                                                         Dim again = If(i = 3, WhenOpen(Of DialogMsgBox)(Sub(d) d.Close()), Nothing)
-                                                        If k.rbA.Text = right(k.txtQuest.Text) Then k.rbA.Checked = True Else k.rbB.Checked = True
+                                                        choose(k)
                                                         again?.Dispose()
                                                     Next
                                                     counted = k.LblCorrect.Text
